@@ -1,0 +1,8 @@
+using System.Windows;
+
+namespace Text
+{
+    public partial class App : Application
+    {
+    }
+}
