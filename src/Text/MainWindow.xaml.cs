@@ -47,9 +47,18 @@ namespace Text
             // disables the button.
             string tmpfind = findline.Text;
             findline.Text= "";
-            // Input is used as a regex pattern, so characters like "." or "(" act as syntax, and
-            // an invalid pattern throws ArgumentException here.
-            Regex reg = new Regex(tmpfind);
+            // Input is used as a regex pattern, so characters like "." or "(" act as syntax; an
+            // invalid pattern, such as an unbalanced "(", is reported as no matches.
+            Regex reg;
+            try
+            {
+                reg = new Regex(tmpfind);
+            }
+            catch (ArgumentException)
+            {
+                resultline.Text += String.Format("Слово встретилось в тексте {0} раз(а)\n", wordCount);
+                return;
+            }
             for (int i = 1; i < lineslist.Count; i++)
             {
                 MatchCollection mc = reg.Matches(lineslist[i]);
