@@ -13,7 +13,7 @@ Module MyModule
         Dim fsRead As System.IO.FileStream
         Dim fsWrite As System.IO.FileStream
         Dim tmpStr As String
-        Dim vntLine As [String]()
+        Dim vntLine As String()
         Dim strCR As String
         Dim chrLF() As Char
         Dim strLF As String
