@@ -5,7 +5,7 @@ Public Class Form2
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Location = New Point(565, 0)
-        Me.Text = ("Code")
+        Me.Text = "Code"
         RichTextBox1.Visible = False
 
         ' Text takes the raw RTF source, markup included, so the Mid offsets below count
@@ -31,7 +31,7 @@ Public Class Form2
         End Select
     End Sub
 
-    Private Sub richTextBox2_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles RichTextBox2.LostFocus
+    Private Sub RichTextBox2_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles RichTextBox2.LostFocus
         ' Reset so the next opening shows the whole file.
         wahl = 0
         Me.Close()
